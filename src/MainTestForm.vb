@@ -81,7 +81,7 @@ Public Class MainTestForm
     ''' <summary>
     ''' A status value not listed below appends only the prefix line.
     ''' </summary>
-    Public Sub StatusUpdateEventHandler(ByVal nStatus As Integer)
+    Public Sub StatusUpdateEventHandler(ByVal nStatus As Integer) Handles printerObj.StatusUpdateEvent
         Dim strStatus As String
 
         strStatus = "StatusUpdateEvent :: "
@@ -160,11 +160,11 @@ Public Class MainTestForm
     ''' <summary>
     ''' nErrRes is never assigned, so the caller's error response value stays as it was.
     ''' </summary>
-    Public Sub ErrorEventHandler(ByVal nErrorCode As Integer, ByVal nErrExt As Integer, ByVal nErrLocus As Integer, ByRef nErrRes As Integer)
+    Public Sub ErrorEventHandler(ByVal nErrorCode As Integer, ByVal nErrExt As Integer, ByVal nErrLocus As Integer, ByRef nErrRes As Integer) Handles printerObj.ErrorEvent
         DisplayErrorStatus("ErrorEvent", nErrorCode, nErrExt)
     End Sub
 
-    Public Sub OutputEventHandler(ByVal nOutputID As Integer)
+    Public Sub OutputEventHandler(ByVal nOutputID As Integer) Handles printerObj.OutputCompleteEvent
         txtBoxStatus.AppendText("OutputCompleteEvent - OutputID :: " + Convert.ToString(nOutputID) + vbCrLf)
     End Sub
 

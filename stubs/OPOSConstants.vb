@@ -25,6 +25,8 @@ Namespace POS.Devices
         OPOS_E_DEPRECATED = 115
 
         OPOS_EFIRMWARE_BAD_FILE = 201
+
+        OPOS_ER_CLEAR = 12
     End Enum
 
     Public Enum OPOSPOSPrinterConstants
@@ -72,6 +74,9 @@ Namespace POS.Devices
         OPOS_EPTR_REC_EMPTY = 203
         OPOS_EPTR_SLP_EMPTY = 204
         OPOS_EPTR_BADFORMAT = 207
+
+        PTR_SUE_SLP_EMPTY = 27
+        PTR_SUE_SLP_PAPEROK = 29
     End Enum
 
 End Namespace

@@ -20,8 +20,30 @@ Namespace POS.Devices
         Private _inserting As Boolean
         Private _removing As Boolean
         Private _formInserted As Boolean
+        Private _asyncMode As Boolean
+        Private _pending As Integer
+
+        Public Event StatusUpdateEvent(Data As Integer)
+        Public Event ErrorEvent(ResultCode As Integer, ResultCodeExtended As Integer, ErrorLocus As Integer, ByRef ErrorResponse As Integer)
+        Public Event OutputCompleteEvent(OutputID As Integer)
 
         Public ReadOnly Property CheckHealthText As String
+        Public ReadOnly Property OutputID As Integer
+
+        Public Overrides ReadOnly Property State As Integer
+            Get
+                Return If(_pending > 0, OPOS_S_BUSY, MyBase.State)
+            End Get
+        End Property
+
+        Public Property AsyncMode As Boolean
+            Get
+                Return _asyncMode
+            End Get
+            Set(value As Boolean)
+                If Done(If(State = OPOS_S_CLOSED, OPOS_E_CLOSED, OPOS_SUCCESS)) = OPOS_SUCCESS Then _asyncMode = value
+            End Set
+        End Property
 
         Public Property MapMode As Integer
             Get
@@ -46,20 +68,20 @@ Namespace POS.Devices
         End Property
 
         Public Overrides Function Open(name As String) As Integer
-            If MyBase.Open(name) = OPOS_SUCCESS Then _mapMode = 1
+            If MyBase.Open(name) = OPOS_SUCCESS Then
+                _mapMode = 1
+                _asyncMode = False
+                _OutputID = 0
+            End If
             Return ResultCode
         End Function
 
         Public Function PrintNormal(station As Integer, data As String) As Integer
             If Refused(station) Then Return ResultCode
-            If station = PTR_S_SLIP AndAlso Not _formInserted Then Return Done(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY)
             ' A line ends at LF; the text after the last one, if any, is printed too.
             Dim lines As New List(Of String)(data.Replace(vbCrLf, vbLf).Split(ChrW(10)))
             If lines.Count > 1 AndAlso lines.Last() = "" Then lines.RemoveAt(lines.Count - 1)
-            For Each line As String In lines
-                Print(station, Regex.Replace(line, ChrW(27) & "\|([0-9]{1,2})B", AddressOf StoredBitmap))
-            Next
-            Return Done(OPOS_SUCCESS)
+            Return Output(station, lines.Select(Function(line) Regex.Replace(line, ChrW(27) & "\|([0-9]{1,2})B", AddressOf StoredBitmap)).ToArray())
         End Function
 
         Private Function StoredBitmap(escape As Match) As String
@@ -77,8 +99,7 @@ Namespace POS.Devices
         Public Function CutPaper(percentage As Integer) As Integer
             If NotReady() Then Return ResultCode
             If percentage < 1 OrElse percentage > 100 Then Return Done(OPOS_E_ILLEGAL)
-            Print(PTR_S_RECEIPT, $"Cut {percentage}%")
-            Return Done(OPOS_SUCCESS)
+            Return Output(PTR_S_RECEIPT, $"Cut {percentage}%")
         End Function
 
         Public Function RotatePrint(station As Integer, rotation As Integer) As Integer
@@ -139,6 +160,7 @@ Namespace POS.Devices
             If Not waiting Then Return Done(OPOS_E_ILLEGAL)
             waiting = False
             _formInserted = inserted
+            Post(Sub() RaiseEvent StatusUpdateEvent(If(inserted, PTR_SUE_SLP_PAPEROK, PTR_SUE_SLP_EMPTY)))
             Return Done(OPOS_SUCCESS)
         End Function
 
@@ -150,9 +172,8 @@ Namespace POS.Devices
                 Return Done(OPOS_E_ILLEGAL)
             End If
             Dim text As String = {"none", "above", "below"}(textAt)
-            Print(station, $"Barcode {Symbologies(symbology)} {data}, height {height} {Unit}, width {width} {Unit}, " &
-                  $"alignment {Place(alignment)}, text {text}")
-            Return Done(OPOS_SUCCESS)
+            Return Output(station, $"Barcode {Symbologies(symbology)} {data}, height {height} {Unit}, width {width} {Unit}, " &
+                                   $"alignment {Place(alignment)}, text {text}")
         End Function
 
         ''' <summary>
@@ -174,8 +195,8 @@ Namespace POS.Devices
 
         Public Function PrintBitmap(station As Integer, fileName As String, width As Integer, alignment As Integer) As Integer
             Dim line As String = BitmapLine(station, fileName, width, alignment)
-            If line IsNot Nothing Then Print(station, line)
-            Return ResultCode
+            If line Is Nothing Then Return ResultCode
+            Return Output(station, line)
         End Function
 
         ''' <summary>
@@ -226,6 +247,42 @@ Namespace POS.Devices
             If station <> PTR_S_RECEIPT AndAlso station <> PTR_S_SLIP Then Return Done(OPOS_E_ILLEGAL) <> 0
             Return False
         End Function
+
+        ''' <summary>
+        ''' Prints the lines now, or in AsyncMode after the call has returned, under a new OutputID.
+        ''' A slip with no form inserted fails the call, or in AsyncMode raises ErrorEvent and the
+        ''' output is dropped, whatever the response.
+        ''' </summary>
+        Private Function Output(station As Integer, ParamArray lines As String()) As Integer
+            If Not _asyncMode Then
+                If station = PTR_S_SLIP AndAlso Not _formInserted Then Return Done(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY)
+                Array.ForEach(lines, Sub(line) Print(station, line))
+                Return Done(OPOS_SUCCESS)
+            End If
+            _OutputID += 1
+            Dim id As Integer = _OutputID
+            _pending += 1
+            Post(Sub()
+                     _pending -= 1
+                     If station = PTR_S_SLIP AndAlso Not _formInserted Then
+                         Dim response As Integer = OPOS_ER_CLEAR
+                         RaiseEvent ErrorEvent(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY, 1, response)
+                     Else
+                         Array.ForEach(lines, Sub(line) Print(station, line))
+                         RaiseEvent OutputCompleteEvent(id)
+                     End If
+                 End Sub)
+            Return Done(OPOS_SUCCESS)
+        End Function
+
+        ''' <summary>
+        ''' Runs the work after the call has returned, on the caller's thread where it has a
+        ''' SynchronizationContext.
+        ''' </summary>
+        Private Shared Sub Post(work As Action)
+            Dim context As SynchronizationContext = If(SynchronizationContext.Current, New SynchronizationContext())
+            context.Post(Sub(state) work(), Nothing)
+        End Sub
 
         Private Sub Print(station As Integer, text As String)
             Console.WriteLine($"[{If(station = PTR_S_SLIP, "Slip", "Receipt")}] {text.Replace(ChrW(27), "ESC")}")

@@ -38,6 +38,18 @@ Public MustInherit Class FormTest
         Form.txtBoxStatus.Clear()
     End Sub
 
+    ''' <summary>
+    ''' Sets a printer property on the Printer Properties tab, as its grid does.
+    ''' </summary>
+    Protected Sub SetInGrid(name As String, value As Object)
+        Form.TabControl1.SelectedTab = Form.TabPage2
+        Application.DoEvents()
+        Dim item As GridItem = Form.grdPrnProps.SelectedGridItem.Parent.GridItems.Cast(Of GridItem).First(Function(row) row.Label = name)
+        item.PropertyDescriptor.SetValue(Form.grdPrnProps.SelectedObject, value)
+        Form.TabControl1.SelectedTab = Form.TabPage1
+        Application.DoEvents()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Console.SetOut(_console)
         Form.Dispose()

@@ -72,13 +72,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub SlipPrintsOnlyWithAFormInserted()
+    Public Sub SlipPrintsOnlyWithAFormInsertedAndReportsItsStatus()
         OpenPrinter()
         Form.txtBoxPrint.Text = "slip"
         Click(Form.BtnPrnSlip, Form.btnBgnInsert, Form.btnEndInsert, Form.BtnPrnSlip, Form.BtnBgnRemoval, Form.BtnEndRemoval, Form.BtnPrnSlip)
         Assert.Equal("PrintNormal - Slip:: OPOS_E_EXTENDED" & vbCrLf & "BeginInsertion:: OPOS_SUCCESS" & vbCrLf &
-                     "EndInsertion:: OPOS_SUCCESS" & vbCrLf & "PrintNormal - Slip:: OPOS_SUCCESS" & vbCrLf &
-                     "BeginRemoval:: OPOS_SUCCESS" & vbCrLf & "EndRemoval:: OPOS_SUCCESS" & vbCrLf &
+                     "EndInsertion:: OPOS_SUCCESS" & vbCrLf & "StatusUpdateEvent :: PTR_SUE_SLP_PAPEROK" & vbCrLf &
+                     "PrintNormal - Slip:: OPOS_SUCCESS" & vbCrLf & "BeginRemoval:: OPOS_SUCCESS" & vbCrLf &
+                     "EndRemoval:: OPOS_SUCCESS" & vbCrLf & "StatusUpdateEvent :: PTR_SUE_SLP_EMPTY" & vbCrLf &
                      "PrintNormal - Slip:: OPOS_E_EXTENDED" & vbCrLf, Status)
         Assert.Equal("[Slip] slip" & Environment.NewLine, Printed)
     End Sub
@@ -148,11 +149,8 @@ Public Class JobTests
         Click(Form.btnCut)
         Click(Form.btnClear)
         Assert.Equal("", Status)
-        Form.TabControl1.SelectedTab = Form.TabPage2
-        Application.DoEvents()
+        SetInGrid("MapMode", 2)
         Assert.Same(Form.printerObj, Form.grdPrnProps.SelectedObject)
-        Dim mapMode As GridItem = Form.grdPrnProps.SelectedGridItem.Parent.GridItems.Cast(Of GridItem).First(Function(item) item.Label = "MapMode")
-        mapMode.PropertyDescriptor.SetValue(Form.printerObj, 2)
         Assert.Equal(2, Form.printerObj.MapMode)
     End Sub
 End Class
