@@ -249,29 +249,33 @@ Namespace POS.Devices
         End Function
 
         ''' <summary>
-        ''' Prints the lines now, or in AsyncMode after the call has returned, under a new OutputID.
-        ''' A slip with no form inserted fails the call, or in AsyncMode raises ErrorEvent and the
-        ''' output is dropped, whatever the response.
+        ''' Prints the lines now, or in AsyncMode after the call has returned, under a new OutputID;
+        ''' then a slip with no form inserted raises ErrorEvent and the output is dropped, whatever
+        ''' the response.
         ''' </summary>
         Private Function Output(station As Integer, ParamArray lines As String()) As Integer
-            If Not _asyncMode Then
-                If station = PTR_S_SLIP AndAlso Not _formInserted Then Return Done(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY)
-                Array.ForEach(lines, Sub(line) Print(station, line))
-                Return Done(OPOS_SUCCESS)
-            End If
+            If Not _asyncMode Then Return Deliver(station, lines)
             _OutputID += 1
             Dim id As Integer = _OutputID
             _pending += 1
             Post(Sub()
                      _pending -= 1
-                     If station = PTR_S_SLIP AndAlso Not _formInserted Then
-                         Dim response As Integer = OPOS_ER_CLEAR
-                         RaiseEvent ErrorEvent(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY, 1, response)
-                     Else
-                         Array.ForEach(lines, Sub(line) Print(station, line))
+                     If Deliver(station, lines) = OPOS_SUCCESS Then
                          RaiseEvent OutputCompleteEvent(id)
+                     Else
+                         Dim response As Integer = OPOS_ER_CLEAR
+                         RaiseEvent ErrorEvent(ResultCode, ResultCodeExtended, 1, response)
                      End If
                  End Sub)
+            Return Done(OPOS_SUCCESS)
+        End Function
+
+        ''' <summary>
+        ''' Prints the lines, unless they are for the slip and no form is inserted.
+        ''' </summary>
+        Private Function Deliver(station As Integer, lines As String()) As Integer
+            If station = PTR_S_SLIP AndAlso Not _formInserted Then Return Done(OPOS_E_EXTENDED, OPOS_EPTR_SLP_EMPTY)
+            Array.ForEach(lines, Sub(line) Print(station, line))
             Return Done(OPOS_SUCCESS)
         End Function
 
