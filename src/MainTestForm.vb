@@ -208,9 +208,6 @@ Public Class MainTestForm
             Case POS.Devices.OPOSConstants.OPOS_E_EXISTS
                 txtBoxStatus.AppendText(strError + "OPOS_E_EXISTS" + vbCrLf)
 
-            Case POS.Devices.OPOSConstants.OPOS_E_EXTENDED
-                txtBoxStatus.AppendText(strError + "OPOS_E_EXTENDED" + vbCrLf)
-
             Case POS.Devices.OPOSConstants.OPOS_E_FAILURE
                 txtBoxStatus.AppendText(strError + "OPOS_E_FAILURE" + vbCrLf)
 
@@ -299,7 +296,7 @@ Public Class MainTestForm
 
         ' Station 2 is the receipt; BtnPrnSlip uses 4 for the slip.
         nResultCode = printerObj.PrintNormal(2, txtBoxPrint.Text)
-        DisplayErrorStatus("PrintNormal - Receipt", nResultCode, 0)
+        DisplayErrorStatus("PrintNormal - Receipt", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
@@ -330,7 +327,7 @@ Public Class MainTestForm
         ' 90 percent gives a partial cut. 100 would be a full cut.
         nResultCode = printerObj.CutPaper(90)
 
-        DisplayErrorStatus("CutPaper", nResultCode, 0)
+        DisplayErrorStatus("CutPaper", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnValidate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnValidate.Click
@@ -373,7 +370,7 @@ Public Class MainTestForm
 
         nResultCode = printerObj.RotatePrint(2, nRotation)
 
-        DisplayErrorStatus("RotatePrint", nResultCode, 0)
+        DisplayErrorStatus("RotatePrint", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnIntChk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIntChk.Click
@@ -405,7 +402,7 @@ Public Class MainTestForm
 
         ' The slip insertion and removal calls wait at most 2000 ms.
         nResultCode = printerObj.BeginInsertion(2000)
-        DisplayErrorStatus("BeginInsertion", nResultCode, 0)
+        DisplayErrorStatus("BeginInsertion", nResultCode, printerObj.ResultCodeExtended)
 
     End Sub
 
@@ -413,7 +410,7 @@ Public Class MainTestForm
         Dim nResultCode As Integer
 
         nResultCode = printerObj.EndInsertion()
-        DisplayErrorStatus("EndInsertion", nResultCode, 0)
+        DisplayErrorStatus("EndInsertion", nResultCode, printerObj.ResultCodeExtended)
 
     End Sub
 
@@ -421,7 +418,7 @@ Public Class MainTestForm
         Dim nResultCode As Integer
 
         nResultCode = printerObj.BeginRemoval(2000)
-        DisplayErrorStatus("BeginRemoval", nResultCode, 0)
+        DisplayErrorStatus("BeginRemoval", nResultCode, printerObj.ResultCodeExtended)
 
     End Sub
 
@@ -429,14 +426,14 @@ Public Class MainTestForm
         Dim nResultCode As Integer
 
         nResultCode = printerObj.EndRemoval()
-        DisplayErrorStatus("EndRemoval", nResultCode, 0)
+        DisplayErrorStatus("EndRemoval", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub BtnPrnSlip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrnSlip.Click
         Dim nResultCode As Integer
 
         nResultCode = printerObj.PrintNormal(4, txtBoxPrint.Text)
-        DisplayErrorStatus("PrintNormal - Slip", nResultCode, 0)
+        DisplayErrorStatus("PrintNormal - Slip", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnSampBC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSampBC.Click
@@ -488,7 +485,7 @@ Public Class MainTestForm
         nResultCode = printerObj.PrintBarCode(2, strBCData, nBarcode, 50, 100, POS.Devices.OPOSPOSPrinterConstants.PTR_BC_LEFT, nTextPos)
 
 
-        DisplayErrorStatus("PrintBarcode - Sample", nResultCode, 0)
+        DisplayErrorStatus("PrintBarcode - Sample", nResultCode, printerObj.ResultCodeExtended)
 
     End Sub
 
@@ -531,7 +528,7 @@ Public Class MainTestForm
 
         nResultCode = printerObj.PrintBarCode(2, strBCData, nBarcode, nHeight, nWidth, nAlignment, nTextPos)
 
-        DisplayErrorStatus("PrintBarCode", nResultCode, 0)
+        DisplayErrorStatus("PrintBarCode", nResultCode, printerObj.ResultCodeExtended)
 
     End Sub
 
@@ -598,7 +595,7 @@ Public Class MainTestForm
 
         nResultCode = printerObj.PrintBitmap(2, txtBmpFile.Text, nBmpWidth, nAlignment)
 
-        DisplayErrorStatus("PrintBitmap", nResultCode, 0)
+        DisplayErrorStatus("PrintBitmap", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnSetBmp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetBmp.Click
@@ -639,7 +636,7 @@ Public Class MainTestForm
         ' The bitmap is stored under nBmpNum for station 2, the receipt station.
         nResultCode = printerObj.SetBitmap(nBmpNum, 2, txtBmpFile.Text, nBmpWidth, nAlignment)
 
-        DisplayErrorStatus("SetBitmap", nResultCode, 0)
+        DisplayErrorStatus("SetBitmap", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
     Private Sub btnOpenCD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenCD.Click

@@ -24,7 +24,7 @@ Public Class EventJobTests
         OpenPrinter()
         SetInGrid("AsyncMode", True)
         Click(Form.BtnPrnSlip)
-        Assert.Equal("PrintNormal - Slip:: OPOS_SUCCESS" & vbCrLf & "ErrorEvent:: OPOS_E_EXTENDED" & vbCrLf, Status)
+        Assert.Equal("PrintNormal - Slip:: OPOS_SUCCESS" & vbCrLf & "ErrorEvent:: Extended Error :: OPOS_EPTR_SLP_EMPTY" & vbCrLf, Status)
         Assert.Equal("", Printed)
     End Sub
 End Class

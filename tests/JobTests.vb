@@ -76,11 +76,11 @@ Public Class JobTests
         OpenPrinter()
         Form.txtBoxPrint.Text = "slip"
         Click(Form.BtnPrnSlip, Form.btnBgnInsert, Form.btnEndInsert, Form.BtnPrnSlip, Form.BtnBgnRemoval, Form.BtnEndRemoval, Form.BtnPrnSlip)
-        Assert.Equal("PrintNormal - Slip:: OPOS_E_EXTENDED" & vbCrLf & "BeginInsertion:: OPOS_SUCCESS" & vbCrLf &
+        Assert.Equal("PrintNormal - Slip:: Extended Error :: OPOS_EPTR_SLP_EMPTY" & vbCrLf & "BeginInsertion:: OPOS_SUCCESS" & vbCrLf &
                      "EndInsertion:: OPOS_SUCCESS" & vbCrLf & "StatusUpdateEvent :: PTR_SUE_SLP_PAPEROK" & vbCrLf &
                      "PrintNormal - Slip:: OPOS_SUCCESS" & vbCrLf & "BeginRemoval:: OPOS_SUCCESS" & vbCrLf &
                      "EndRemoval:: OPOS_SUCCESS" & vbCrLf & "StatusUpdateEvent :: PTR_SUE_SLP_EMPTY" & vbCrLf &
-                     "PrintNormal - Slip:: OPOS_E_EXTENDED" & vbCrLf, Status)
+                     "PrintNormal - Slip:: Extended Error :: OPOS_EPTR_SLP_EMPTY" & vbCrLf, Status)
         Assert.Equal("[Slip] slip" & Environment.NewLine, Printed)
     End Sub
 
