@@ -294,8 +294,7 @@ Public Class MainTestForm
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim nResultCode As Integer
 
-        ' Station 2 is the receipt; BtnPrnSlip uses 4 for the slip.
-        nResultCode = printerObj.PrintNormal(2, txtBoxPrint.Text)
+        nResultCode = printerObj.PrintNormal(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, txtBoxPrint.Text)
         DisplayErrorStatus("PrintNormal - Receipt", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
@@ -334,7 +333,7 @@ Public Class MainTestForm
 
         Dim nResultCode As Integer
         ' This asks whether the text is acceptable for the receipt station without printing it.
-        nResultCode = printerObj.ValidateData(2, txtBoxPrint.Text)
+        nResultCode = printerObj.ValidateData(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, txtBoxPrint.Text)
         DisplayErrorStatus("ValidateData", nResultCode, 0)
 
     End Sub
@@ -350,7 +349,7 @@ Public Class MainTestForm
 
         Dim nResultCode As Integer
         ' Index 0 (Normal) keeps this initial value, because the Select below has no case for it.
-        Dim nRotation As POS.Devices.OPOSPOSPrinterConstants = POS.Devices.OPOSPOSPrinterConstants.PTR_S_JOURNAL
+        Dim nRotation As POS.Devices.OPOSPOSPrinterConstants = POS.Devices.OPOSPOSPrinterConstants.PTR_RP_NORMAL
 
         ' A rotation picked while the device is disabled is not sent later. Pick it again after
         ' Open/Claim/Enable.
@@ -368,7 +367,7 @@ Public Class MainTestForm
                 nRotation = POS.Devices.OPOSPOSPrinterConstants.PTR_RP_ROTATE180
         End Select
 
-        nResultCode = printerObj.RotatePrint(2, nRotation)
+        nResultCode = printerObj.RotatePrint(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, nRotation)
 
         DisplayErrorStatus("RotatePrint", nResultCode, printerObj.ResultCodeExtended)
     End Sub
@@ -432,7 +431,7 @@ Public Class MainTestForm
     Private Sub BtnPrnSlip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrnSlip.Click
         Dim nResultCode As Integer
 
-        nResultCode = printerObj.PrintNormal(4, txtBoxPrint.Text)
+        nResultCode = printerObj.PrintNormal(POS.Devices.OPOSPOSPrinterConstants.PTR_S_SLIP, txtBoxPrint.Text)
         DisplayErrorStatus("PrintNormal - Slip", nResultCode, printerObj.ResultCodeExtended)
     End Sub
 
@@ -482,7 +481,7 @@ Public Class MainTestForm
 
         ' Height 50 and width 100 are in the current MapMode units. Alignment here is always left,
         ' whatever cmbBCAlign shows.
-        nResultCode = printerObj.PrintBarCode(2, strBCData, nBarcode, 50, 100, POS.Devices.OPOSPOSPrinterConstants.PTR_BC_LEFT, nTextPos)
+        nResultCode = printerObj.PrintBarCode(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, strBCData, nBarcode, 50, 100, POS.Devices.OPOSPOSPrinterConstants.PTR_BC_LEFT, nTextPos)
 
 
         DisplayErrorStatus("PrintBarcode - Sample", nResultCode, printerObj.ResultCodeExtended)
@@ -526,7 +525,7 @@ Public Class MainTestForm
             nTextPos = POS.Devices.OPOSPOSPrinterConstants.PTR_BC_TEXT_BELOW
         End If
 
-        nResultCode = printerObj.PrintBarCode(2, strBCData, nBarcode, nHeight, nWidth, nAlignment, nTextPos)
+        nResultCode = printerObj.PrintBarCode(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, strBCData, nBarcode, nHeight, nWidth, nAlignment, nTextPos)
 
         DisplayErrorStatus("PrintBarCode", nResultCode, printerObj.ResultCodeExtended)
 
@@ -593,7 +592,7 @@ Public Class MainTestForm
             nAlignment = POS.Devices.OPOSPOSPrinterConstants.PTR_BM_RIGHT
         End If
 
-        nResultCode = printerObj.PrintBitmap(2, txtBmpFile.Text, nBmpWidth, nAlignment)
+        nResultCode = printerObj.PrintBitmap(POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, txtBmpFile.Text, nBmpWidth, nAlignment)
 
         DisplayErrorStatus("PrintBitmap", nResultCode, printerObj.ResultCodeExtended)
     End Sub
@@ -633,8 +632,7 @@ Public Class MainTestForm
         ' cmbBmpNum is editable and its last item is empty. Empty or non-numeric text makes CInt
         ' raise an exception before SetBitmap is called.
         nBmpNum = CInt(cmbBmpNum.Text)
-        ' The bitmap is stored under nBmpNum for station 2, the receipt station.
-        nResultCode = printerObj.SetBitmap(nBmpNum, 2, txtBmpFile.Text, nBmpWidth, nAlignment)
+        nResultCode = printerObj.SetBitmap(nBmpNum, POS.Devices.OPOSPOSPrinterConstants.PTR_S_RECEIPT, txtBmpFile.Text, nBmpWidth, nAlignment)
 
         DisplayErrorStatus("SetBitmap", nResultCode, printerObj.ResultCodeExtended)
     End Sub
