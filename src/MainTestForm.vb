@@ -169,12 +169,7 @@ Public Class MainTestForm
     End Sub
 
     Private Sub DisplayErrorStatusEvent(ByVal nStatusCode As Integer)
-
-        Dim strStatusEvent As String
-
-        strStatusEvent = "StatusUpdateEvent:: "
-
-        txtBoxStatus.AppendText(strStatusEvent + "OPOS_SUCCESS" + vbCrLf)
+        txtBoxStatus.AppendText("StatusUpdateEvent:: OPOS_SUCCESS" + vbCrLf)
     End Sub
 
     ''' <summary>
