@@ -10,7 +10,7 @@ Public Class EventJobTests
         Form.txtBoxPrint.Text = "async"
         Form.btnPrint.PerformClick()
         Assert.Equal("", Printed)
-        Assert.Equal(3, Form.printerObj.State)
+        Assert.Equal(Of Integer)(POS.Devices.OPOSConstants.OPOS_S_BUSY, Form.printerObj.State)
         Application.DoEvents()
         Click(Form.btnSampBC)
         Assert.Equal("PrintNormal - Receipt:: OPOS_SUCCESS" & vbCrLf & "OutputCompleteEvent - OutputID :: 1" & vbCrLf &
